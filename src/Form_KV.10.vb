@@ -129,7 +129,7 @@ Partial Public Class Form_KV
         End If
     End Sub
 
-    Private Sub skorost_V1_ediz_TextChanged(sender As System.Object, e As System.EventArgs) Handles skorost_V1_ediz.TextChanged
+    Private Sub skorost_V1_ediz_TextChanged(sender As System.Object, e As System.EventArgs) Handles skorost_V1_ediz.TextChanged, skorost_V1_ediz.SelectedIndexChanged
 
         ' Converts from m/s: ×60 for м/мин and ×100 for см/с. For example, 2.5 m/s becomes 150 and
         ' 250. An unknown unit leaves the text unchanged.
@@ -143,7 +143,7 @@ Partial Public Class Form_KV
 
         End Select
     End Sub
-    Private Sub skorost_V2_ediz_TextChanged(sender As System.Object, e As System.EventArgs) Handles skorost_V2_ediz.TextChanged
+    Private Sub skorost_V2_ediz_TextChanged(sender As System.Object, e As System.EventArgs) Handles skorost_V2_ediz.TextChanged, skorost_V2_ediz.SelectedIndexChanged
 
         Select Case skorost_V2_ediz.Text
             Case "м/с"

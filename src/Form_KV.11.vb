@@ -369,4 +369,8 @@ vyxod_from_raschet_predel:
 
     End Sub
 
+    Private Sub sreda_TextChanged(sender As Object, e As EventArgs) Handles sreda.TextChanged, sreda.SelectedIndexChanged
+        sreda_Change()
+    End Sub
+
 End Class

@@ -29,7 +29,7 @@ Partial Public Class Form_KV
     ''' absolute, 101325 Pa atmospheric and кПа selected, it shows 198.675. Both SI fields must hold
     ''' numbers, or CDbl throws.
     ''' </summary>
-    Private Sub P1_ediz_TextChanged(sender As Object, e As System.EventArgs) Handles P1_ediz.TextChanged
+    Private Sub P1_ediz_TextChanged(sender As Object, e As System.EventArgs) Handles P1_ediz.TextChanged, P1_ediz.SelectedIndexChanged
 
         Me.mnemo_P1_ed.Text = P1_ediz.Text
 
@@ -189,13 +189,13 @@ Partial Public Class Form_KV
         End If
     End Sub
 
-    Private Sub m_ediz_TextChanged(sender As System.Object, e As System.EventArgs) Handles m_ediz.TextChanged
+    Private Sub m_ediz_TextChanged(sender As System.Object, e As System.EventArgs) Handles m_ediz.TextChanged, m_ediz.SelectedIndexChanged
         If gotov Then
             Me.m.Text = Me.преобразовать_динамическую_вязкость_из_Па_с(Me.СИ_Динамическая_вязкость.Text, Me.m_ediz.Text)
         End If
     End Sub
 
-    Private Sub kin_v_ediz_TextChanged(sender As Object, e As System.EventArgs) Handles kin_v_ediz.TextChanged
+    Private Sub kin_v_ediz_TextChanged(sender As Object, e As System.EventArgs) Handles kin_v_ediz.TextChanged, kin_v_ediz.SelectedIndexChanged
         If gotov Then
             Me.kin_v.Text = Me.преобразовать_кинематическую_вязкость_из_Стокс(Me.СИ_Кинематическая_вязкость.Text, Me.kin_v_ediz.Text)
         End If
@@ -204,7 +204,7 @@ Partial Public Class Form_KV
     ''' <summary>
     ''' A unit change reuses the p_rab handler to redraw the shown density from p_rab.
     ''' </summary>
-    Private Sub Плотность_рабочая1_ediz_TextChanged(sender As Object, e As System.EventArgs) Handles Плотность_рабочая1_ediz.TextChanged
+    Private Sub Плотность_рабочая1_ediz_TextChanged(sender As Object, e As System.EventArgs) Handles Плотность_рабочая1_ediz.TextChanged, Плотность_рабочая1_ediz.SelectedIndexChanged
         Me.p_rab_TextChanged(Nothing, Nothing)
     End Sub
 
@@ -213,7 +213,7 @@ Partial Public Class Form_KV
     ''' 100. The temperature-after-regulator handler is then rerun so that it shows the new unit
     ''' too.
     ''' </summary>
-    Private Sub t_ediz_TextChanged(sender As System.Object, e As System.EventArgs) Handles t_ediz.TextChanged
+    Private Sub t_ediz_TextChanged(sender As System.Object, e As System.EventArgs) Handles t_ediz.TextChanged, t_ediz.SelectedIndexChanged
         If gotov Then
             mnemo_T1_ed.Text = Me.t_ediz.Text
             mnemo_T2_ed.Text = Me.t_ediz.Text
@@ -227,7 +227,7 @@ Partial Public Class Form_KV
         End If
     End Sub
 
-    Private Sub Pnp_ediz_TextChanged(sender As Object, e As System.EventArgs) Handles Pnp_ediz.TextChanged
+    Private Sub Pnp_ediz_TextChanged(sender As Object, e As System.EventArgs) Handles Pnp_ediz.TextChanged, Pnp_ediz.SelectedIndexChanged
         If gotov Then
             Pnp.Text = Me.преобразовать_давление_из_Па(Me.СИ_Давление_насыщенных_паров.Text, Me.Pnp_ediz.Text)
         End If

@@ -128,7 +128,7 @@ Partial Public Class Form_KV
         If d_usl.Items.Count > 0 Then d_usl.SelectedIndex = 0
     End Sub
 
-    Private Sub D1_TextChanged(sender As Object, e As EventArgs) Handles D1.TextChanged
+    Private Sub D1_TextChanged(sender As Object, e As EventArgs) Handles D1.TextChanged, D1.SelectedIndexChanged
         ' gotov stays False until Form_KV_Load has finished LOAD_PARAM, so changes to the
         ' lists during start-up run no calculation.
         If Not gotov Then Return
@@ -147,7 +147,7 @@ Partial Public Class Form_KV
         End If
     End Sub
 
-    Private Sub D2_TextChanged(sender As Object, e As EventArgs) Handles D2.TextChanged
+    Private Sub D2_TextChanged(sender As Object, e As EventArgs) Handles D2.TextChanged, D2.SelectedIndexChanged
         If Not gotov Then Return
         СИ_Скорость_потока_после_регулятора.Text = расчетать_скорость_м_с(D2.Text, p_rab2.Text)
         If sreda_sost.Text = "Жидкость" Then
@@ -162,7 +162,7 @@ Partial Public Class Form_KV
         End If
     End Sub
 
-    Private Sub d_usl_TextChanged(sender As Object, e As EventArgs) Handles d_usl.TextChanged
+    Private Sub d_usl_TextChanged(sender As Object, e As EventArgs) Handles d_usl.TextChanged, d_usl.SelectedIndexChanged
         If Not gotov Then Return
         ' CDbl throws on empty text, so all three bore fields must hold numbers whenever gotov
         ' is True.
@@ -202,7 +202,7 @@ Partial Public Class Form_KV
         P2_si_Kpa.Text = Math.Round(P2_si_pa.Text * 1000, 5)
     End Sub
 
-    Private Sub Q_tip_rashoda_TextChanged(sender As Object, e As EventArgs) Handles Q_tip_rashoda.TextChanged
+    Private Sub Q_tip_rashoda_TextChanged(sender As Object, e As EventArgs) Handles Q_tip_rashoda.TextChanged, Q_tip_rashoda.SelectedIndexChanged
         Q_edizm.Items.Clear()
         If Q_tip_rashoda.Text = "Массовый расход" Then
             Q_edizm.Items.Add("кг/ч")
@@ -221,7 +221,7 @@ Partial Public Class Form_KV
         End If
     End Sub
 
-    Private Sub Q_edizm_TextChanged(sender As Object, e As EventArgs) Handles Q_edizm.TextChanged
+    Private Sub Q_edizm_TextChanged(sender As Object, e As EventArgs) Handles Q_edizm.TextChanged, Q_edizm.SelectedIndexChanged
         mnemo_Q_ed.Text = Q_edizm.Text
         ' si() runs first so that СИ_Расход_кг_ч is current before it is converted.
         Call si()
@@ -245,17 +245,17 @@ Partial Public Class Form_KV
         End Select
     End Sub
 
-    Private Sub P1_tip_davlen_TextChanged(sender As Object, e As EventArgs) Handles P1_tip_davlen.TextChanged
+    Private Sub P1_tip_davlen_TextChanged(sender As Object, e As EventArgs) Handles P1_tip_davlen.TextChanged, P1_tip_davlen.SelectedIndexChanged
         ' Reuses the unit handler, which does not read its arguments, to recompute the
         ' displayed pressure.
         P1_ediz_TextChanged(Nothing, Nothing)
     End Sub
 
-    Private Sub P2_tip_davlen_TextChanged(sender As Object, e As EventArgs) Handles P2_tip_davlen.TextChanged
+    Private Sub P2_tip_davlen_TextChanged(sender As Object, e As EventArgs) Handles P2_tip_davlen.TextChanged, P2_tip_davlen.SelectedIndexChanged
         P2_ediz_TextChanged(Nothing, Nothing)
     End Sub
 
-    Private Sub P2_ediz_TextChanged(sender As Object, e As EventArgs) Handles P2_ediz.TextChanged
+    Private Sub P2_ediz_TextChanged(sender As Object, e As EventArgs) Handles P2_ediz.TextChanged, P2_ediz.SelectedIndexChanged
         mnemo_P2_ed.Text = P2_ediz.Text
         If P2_tip_davlen.Text = "Давление на выходе абсолютное" Then
             P2.Text = преобразовать_давление_из_Па(СИ_Давление_на_выходе.Text, P2_ediz.Text)
@@ -266,7 +266,7 @@ Partial Public Class Form_KV
         End If
     End Sub
 
-    Private Sub sreda_sost_TextChanged(sender As Object, e As EventArgs) Handles sreda_sost.TextChanged
+    Private Sub sreda_sost_TextChanged(sender As Object, e As EventArgs) Handles sreda_sost.TextChanged, sreda_sost.SelectedIndexChanged
         Dim Class_access_bd As Class_access_bd
         Class_access_bd = New Class_access_bd
         Dim polnoe_imya_bd1 = "vibor_klapana"
@@ -321,7 +321,7 @@ Partial Public Class Form_KV
     Private Sub vid_reg_organa_SelectedIndexChanged(sender As Object, e As EventArgs) Handles vid_reg_organa.SelectedIndexChanged
     End Sub
 
-    Private Sub vid_reg_organa_TextChanged(sender As Object, e As EventArgs) Handles vid_reg_organa.TextChanged
+    Private Sub vid_reg_organa_TextChanged(sender As Object, e As EventArgs) Handles vid_reg_organa.TextChanged, vid_reg_organa.SelectedIndexChanged
         Сбросить_поля_результатов()
         Dim Class_access_bd As Class_access_bd
         Class_access_bd = New Class_access_bd
@@ -345,7 +345,7 @@ Partial Public Class Form_KV
 
     Private Sub Form_KV_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) _
         Handles Me.HelpButtonClicked
-        Dim b As Form_about = New Form_about()
+        Dim b As Dialog_descriptions = New Dialog_descriptions()
         b.ShowDialog()
         ' Cancelling suppresses the default help-cursor mode after the about box closes.
         e.Cancel = True
