@@ -197,20 +197,20 @@ Partial Public Class Form_KV
                 ' Each unit box is set before its value, so the value is read in the unit the row
                 ' was loaded in.
                 p_ediz.Text = "г/см3"
-                p.Text = Round(sreader("plotnost"))
+                p.Text = sreader("plotnost")
                 m_ediz.Text = "cP"
-                m.Text = Round(sreader("din_vyazkost"))
+                m.Text = sreader("din_vyazkost")
                 Pnp_ediz.Text = "ат (кгс/см2)"
-                Pnp.Text = Round(sreader("P_nas_para"))
+                Pnp.Text = sreader("P_nas_para")
                 Pkr_ediz.Text = "ат (кгс/см2)"
-                Pkr.Text = Round(sreader("P_krit"))
+                Pkr.Text = sreader("P_krit")
                 kin_v_ediz.Text = "м2/с"
-                K.Text = Round(sreader("koef_szim"))
-                a.Text = Round(sreader("adiabata"))
+                K.Text = sreader("koef_szim")
+                a.Text = sreader("adiabata")
 
-                Постоянная_сазерленда.Text = Round(sreader("post_sazerlenda"))
-                Динамическая_вязкость_0.Text = Round(sreader("din_vyazkost"))
-                Температура_Т0.Text = Round(sreader("T0"))
+                Постоянная_сазерленда.Text = sreader("post_sazerlenda")
+                Динамическая_вязкость_0.Text = sreader("din_vyazkost")
+                Температура_Т0.Text = sreader("T0")
                 access_bd.connect_close()
                 Mybd.Close()
             End If
