@@ -113,6 +113,10 @@ Partial Public Class Form_KV
         End If
     End Sub
 
+    Private Sub СИ_Расход_кг_ч_TextChanged(sender As System.Object, e As System.EventArgs) Handles СИ_Расход_кг_ч.TextChanged
+        si()
+    End Sub
+
     Private Sub tk_TextChanged(sender As System.Object, e As System.EventArgs) Handles tk.TextChanged
         ' There is no IsNumeric check here, so tk must already be numeric. For example, 373.15 K
         ' gives 100.
