@@ -63,7 +63,6 @@ Partial Public Class Form_KV
             cmd.CommandText = "select kvu as kvu from kvu_standart order by kvu"
             sreader = cmd.ExecuteReader
             Dim index_kvu As Integer = 0
-            sreader.Read()
             Do While sreader.Read
                 index_kvu = index_kvu + 1       'вводим массив. По индексу можно вытаскивать значение = kvu_standart 
                 ' Values are kept to 4 decimals.
