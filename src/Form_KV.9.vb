@@ -16,7 +16,7 @@ Partial Public Class Form_KV
         ' Relative pressure drop. For example, P1 = 10 and P2 = 4 give x = 0.6.
         Dim x = (P1_si.Text - P2_si.Text) / P1_si.Text
         ' Dividing k by 1.4 makes Fa = 1 for a gas with k = 1.4.
-        Dim Fa = k.Text / 1.4
+        Dim Fa = a.Text / 1.4
         Dim Xtr = Xt.Text
         ' Expansion factor. At x = Fa·Xt it equals 1 − 1/3 ≈ 0.667, so the 0.67 floor holds e
         ' near its value at the critical drop. For example, x = 0.6, Fa = 1 and Xt = 0.72 give
