@@ -63,7 +63,7 @@ Partial Public Class Form_KV
             ListBox1.Items.Add("Fp=" & Fp)
             ' The corrected Xtr overwrites the input value. Later passes and the other regime
             ' branches use this corrected value.
-            Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) * 0.00241 / (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
+            Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) / 0.00241 * (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
             ListBox1.Items.Add("Xtr=" & Xtr)
 
             ' If the correction lifts ka*Xtr to x or above, the flow is no longer choked, and
@@ -129,7 +129,7 @@ Partial Public Class Form_KV
             Do
                 Fp = 1 / Math.Sqrt(1 + (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 0.5 * (1 - (d_predp / D2.Text) ^ 2) ^ 2 - (d_predp / D1.Text) ^ 4 + (d_predp / D2.Text) ^ 4) * Kv_raschet ^ 2 / (0.0016 * d_predp ^ 4))
                 ListBox1.Items.Add("Fp=" & Fp)
-                Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) * 0.00241 / (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
+                Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) / 0.00241 * (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
                 ListBox1.Items.Add("Xtr=" & Xtr)
 
                 ' If the corrected Xtr makes the flow choked, the calculation restarts in the
@@ -175,7 +175,7 @@ Partial Public Class Form_KV
             Do
                 Fp = 1 / Math.Sqrt(1 + (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 0.5 * (1 - (d_predp / D2.Text) ^ 2) ^ 2 - (d_predp / D1.Text) ^ 4 + (d_predp / D2.Text) ^ 4) * Kv_raschet ^ 2 / (0.0016 * d_predp ^ 4))
                 ListBox1.Items.Add("Fp=" & Fp)
-                Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) * 0.00241 / (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
+                Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) / 0.00241 * (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
                 ListBox1.Items.Add("Xtr=" & Xtr)
 
                 If Qsi < ka * Xtr Then
@@ -223,7 +223,7 @@ Partial Public Class Form_KV
             Do
                 Fp = 1 / Math.Sqrt(1 + (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 0.5 * (1 - (d_predp / D2.Text) ^ 2) ^ 2 - (d_predp / D1.Text) ^ 4 + (d_predp / D2.Text) ^ 4) * Kv_raschet ^ 2 / (0.0016 * d_predp ^ 4))
                 ListBox1.Items.Add("Fp=" & Fp)
-                Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) * 0.00241 / (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
+                Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) / 0.00241 * (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
                 ListBox1.Items.Add("Xtr=" & Xtr)
 
                 If Qsi < ka * Xtr Then
