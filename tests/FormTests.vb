@@ -24,6 +24,7 @@ Public Class FormTests
     Public Sub Trial_ExpiredEndDateGivesNoDays()
         Const key As String = "HKEY_CURRENT_USER\Software\Microsoft\MSCF"
         Using f As New Form_KV()
+            f.check_trial()
             Dim kept As Object = My.Computer.Registry.GetValue(key, "PathV", Nothing)
             Try
                 My.Computer.Registry.SetValue(key, "PathV", f.shifr_date(Format(Date.Now.AddDays(-3), "ddMMyyyy")))
