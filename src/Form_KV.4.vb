@@ -60,7 +60,7 @@ Partial Public Class Form_KV
                     p_rab2.Text = P2_si.Text * СИ_Плотность_нормальная.Text * 0.001 * 283.64 /
                         (K.Text * tk.Text)
                     'кинематическая вязкость из динамической
-                    СИ_Кинематическая_вязкость.Text = СИ_Динамическая_вязкость.Text * 10 / СИ_Плотность_рабочая1.Text
+                    СИ_Кинематическая_вязкость.Text = СИ_Динамическая_вязкость.Text * 10 / p_rab.Text
                     kin_v_ediz_TextChanged(Nothing, Nothing)
                 End If
 
@@ -144,7 +144,7 @@ Partial Public Class Form_KV
                 m_ediz_TextChanged(Nothing, Nothing)
 
                 'кинематическая вязкость из динамической
-                СИ_Кинематическая_вязкость.Text = СИ_Динамическая_вязкость.Text / СИ_Плотность_рабочая1.Text * 0.001
+                СИ_Кинематическая_вязкость.Text = СИ_Динамическая_вязкость.Text / СИ_Плотность_рабочая1.Text * 10000
                 kin_v_ediz_TextChanged(Nothing, Nothing)
 
 

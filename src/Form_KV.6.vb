@@ -42,7 +42,7 @@ Partial Public Class Form_KV
             Ppriv = P1_si_pa.Text / Ppr
             Tpriv = tk.Text / Tkr
             'динамическая вязкость
-            СИ_Динамическая_вязкость.Text = Tpr * Ppriv ^ 2 / (30 * (Tpriv - 1)) / 1000000
+            СИ_Динамическая_вязкость.Text = Tpr * (1 + Ppriv ^ 2 / (30 * (Tpriv - 1))) / 1000000
         Else
             'динамическая вязкость
             СИ_Динамическая_вязкость.Text = (Tpr / 1000000)
@@ -52,7 +52,7 @@ Partial Public Class Form_KV
         m_ediz_TextChanged(Nothing, Nothing)
         'расчет показателя адиабаты многокомноментной смеси газов
         a.Text = ((1.556 * (1 + 0.074 * Малярная_доля_Ха.Text) - 0.00039 * tk.Text * (1 - 0.68 * Малярная_доля_Ха.Text) _
-        - 0.208 * p.Text + (P1_si.Text / tk.Text) ^ 1.43 * (384 * (1 - Малярная_доля_Ха.Text) * (P1_si.Text / tk.Text) ^ 0.8 + 26.4 * Малярная_доля_Ха.Text)))
+        - 0.208 * СИ_Плотность_нормальная.Text + (P1_si_pa.Text / tk.Text) ^ 1.43 * (384 * (1 - Малярная_доля_Ха.Text) * (P1_si_pa.Text / tk.Text) ^ 0.8 + 26.4 * Малярная_доля_Ха.Text)))
         'Поправки
         Zvaz_zov_pr = 1 - ((0.0741 * СИ_Плотность_нормальная.Text - 0.006 - 0.063 * Малярная_доля_Ха.Text - 0.0575 * Малярная_доля_Ху.Text) ^ 2)
         ' Fraction left after both listed components: 0.03 and 0.01 leave 0.96. C_0_p divides by

@@ -61,6 +61,9 @@ Public Class ChoiceTests
             Assert.Equal(mu, f.m.Text)
             f.kin_v_ediz.Text = "cS"
             Assert.Equal(CDbl(f.СИ_Кинематическая_вязкость.Text) * 100, CDbl(f.kin_v.Text), 9)
+            f.P1_tip_davlen.Text = "Давление на входе абсолютное"
+            f.P1.Text = "1"
+            Assert.InRange(CDbl(f.kin_v.Text), 10, 30)
             f.P2.Text = "2"
             Assert.Equal("297457,26913", f.СИ_Давление_на_выходе.Text)
         End Using

@@ -71,6 +71,14 @@ Public Class SizingTests
         Using f = Open("Газ", "Природный газ (CH4)", "500", "7", "4")
             Assert.NotEqual("1", f.K.Text)
             AssertSized(f, "Турбулентный поток")
+            Assert.InRange(CDbl(f.m.Text), 0.008, 0.02)
+            Dim index As String = f.a.Text
+            Assert.InRange(CDbl(index), 1.2, 1.4)
+            f.p_ediz.Text = "кг/м3"
+            AssertSized(f, "Турбулентный поток")
+            Assert.Equal(index, f.a.Text)
+            f.P1.Text = "4"
+            Assert.InRange(CDbl(f.m.Text), 0.008, 0.02)
         End Using
     End Sub
 
@@ -83,6 +91,9 @@ Public Class SizingTests
             f.t.Text = "250"
             AssertSized(f, "Турбулентный поток")
             Assert.NotEqual(saturated, CDbl(f.rez_Kv_rasch.Text))
+            f.P1_tip_davlen.Text = "Давление на входе абсолютное"
+            f.P1.Text = "8"
+            Assert.InRange(CDbl(f.kin_v.Text), 0.000001, 0.00001)
         End Using
     End Sub
 
