@@ -55,6 +55,7 @@ err:
         ' errors allows exactly one retry: 1 < 2 resumes, 2 falls through.
         If (errors < 2) Then
             Err.Clear()
+            con.Close()
             con = New System.Data.OleDb.OleDbConnection(con_str)
             ' Resume re-runs the statement that raised the error, so Open is retried on the new
             ' connection.
@@ -85,6 +86,7 @@ have_con:
             While REAd.Read()
                 kolvo_str = kolvo_str + 1
             End While
+            REAd.Close()
 
             If kolvo_str > 0 Then
                 ' Every matching row gets its kolvo_obrasheniy raised by one on each successful
