@@ -86,10 +86,10 @@ turbylentnoe_techenie:
             '---------------------------------------------------------------------------------
             If Kvt_na_Kvl >= 20 Then
                 ListBox1.Items.Add("Турбулентный или кавитация-вскипание----------------------------")
-                ' Execution continues after this message, and the checks below still divide and
-                ' compare using Kc.
+                ' With a zero Kc the sizing stops at this message.
                 If CDbl(Kc.Text) = 0 Then
                     rez_prim.Text = "Расчет с данным типом клапана при данных условиях невозможен"
+                    Exit Sub
                 End If
 
                 ' Cavitation starts when the drop exceeds Kc * (P1 - Pnp). Flashing is then
@@ -104,7 +104,7 @@ turbylentnoe_techenie:
                             MsgBox("Ошибка вычисления Kv вскипания: корень квадратный из отрицательного числа")
                             Exit Sub
                         End If
-                        Kv_vsk = CDbl(Qrab.Text) * Math.Sqrt(CDbl(СИ_Плотность_нормальная.Text) * 0.001 / (CDbl(P1_si.Text) - CDbl(Ff.Text) * CDbl(Pnp.Text)))
+                        Kv_vsk = CDbl(Qrab.Text) * Math.Sqrt(CDbl(СИ_Плотность_нормальная.Text) * 0.001 / (CDbl(Fl.Text) * CDbl(Fl.Text) * (CDbl(P1_si.Text) - CDbl(Ff.Text) * CDbl(Pnp.Text))))
                         new_du = Math.Sqrt(Kv_vsk / CDbl(Kvusl_d2.Text))
                         new_du = tablich_du(new_du)
 
@@ -313,7 +313,7 @@ vyxod_from_raschet_predel:
             End If
 
             If IsNumeric(СИ_Скорость_потока_после_регулятора.Text) Then
-                new_D2 = Math.Sqrt((4 * CDbl(Qrab_m3_s.Text)) / (3.14 * 0.6)) * 1000 'm в мм
+                new_D2 = Math.Sqrt((4 * CDbl(Qrab2_m3_s.Text)) / (3.14 * 0.6)) * 1000 'm в мм
                 new_D2 = tablich_du(new_D2)
             End If
         End If

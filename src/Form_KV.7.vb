@@ -181,9 +181,10 @@ Partial Public Class Form_KV
 
             ListBox1.Items.Add("Турбулентный или кавитация-вскипание----------------------------")
 
-            ' A zero Kc only sets the note, and the checks below still run.
+            ' A zero Kc sets the note and ends the sizing.
             If CDbl(Kc.Text) = 0 Then
                 rez_prim.Text = "Расчет с данным типом клапана при данных условиях невозможен"
+                GoTo L1
             End If
 
             ' A drop above Kc times (P1 minus Pnp) means cavitation or flashing. If the drop is
