@@ -140,7 +140,7 @@ Partial Public Class Form_KV
                         e = 0.67
                     End If
                     ListBox1.Items.Add("e=" & e)
-                    Kv_raschet = ((Qrab.Text * vyazkost) / (217 * (CDbl(P1_si.Text) - CDbl(P2_si.Text)))) ^ (2 / 3) / (e * Fs1.Text)
+                    Kv_raschet = ((Qrab.Text * vyazkost) / (217 * (CDbl(P1_si.Text) - CDbl(P2_si.Text)))) ^ (2 / 3) / (e * Fp * Fs1.Text)
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
                     Kv_raschet = Kv_raschet * Kz.Text
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
@@ -184,7 +184,7 @@ Partial Public Class Form_KV
                         e = 0.67
                     End If
                     ListBox1.Items.Add("e=" & e)
-                    Kv_raschet = Qrab.Text / (31.6 * e * Math.Sqrt(Qsi * P1_si.Text * СИ_Плотность_рабочая1.Text))
+                    Kv_raschet = Qrab.Text / (31.6 * e * Fp * Math.Sqrt(Qsi * P1_si.Text * СИ_Плотность_рабочая1.Text))
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
                     Kv_raschet = Kv_raschet * Kz.Text
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
@@ -232,7 +232,7 @@ Partial Public Class Form_KV
                         e = 0.67
                     End If
                     ListBox1.Items.Add("e=" & e)
-                    Kv_raschet = Qrab.Text / (31.6 * e * Fr * Math.Sqrt(Qsi * P1_si.Text * СИ_Плотность_рабочая1.Text))
+                    Kv_raschet = Qrab.Text / (31.6 * e * Fp * Fr * Math.Sqrt(Qsi * P1_si.Text * СИ_Плотность_рабочая1.Text))
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
                     Kv_raschet = Kv_raschet * Kz.Text
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
