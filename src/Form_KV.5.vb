@@ -244,7 +244,7 @@ Partial Public Class Form_KV
     ''' selected. Rounding to 10 decimals strips binary noise from the product.
     ''' </summary>
     Private Sub p_rab_TextChanged(sender As Object, e As System.EventArgs) Handles p_rab.TextChanged
-        If IsNumeric(p.Text) Then
+        If IsNumeric(p_rab.Text) Then
 
             If Плотность_рабочая1_ediz.Text = "г/см3" Then
                 Me.Плотность_рабочая1.Text = CDbl(Math.Round(CDbl(Me.p_rab.Text), 10))

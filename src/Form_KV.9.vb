@@ -340,6 +340,8 @@ Partial Public Class Form_KV
             Fd.Text = MyReader.Item("Fd")
             Fs1.Text = MyReader.Item("Fs1")
             Kc.Text = MyReader.Item("Kc")
+            MyReader.Close()
+            MyConn.Close()
         End If
     End Sub
 
