@@ -15,6 +15,9 @@ Public Class ChoiceTests
             Assert.Equal({"Вода (H2O)", "Мазут М-40"}, f.sreda.Items.Cast(Of Object).Select(Function(i) CStr(i)))
             f.sreda.Text = "Мазут М-40"
             Assert.Equal({"0,921", "15", "0,01"}, {f.p.Text, f.Pkr.Text, f.Pnp.Text})
+            f.p.Text = ""
+            f.t.Text = "90"
+            Assert.Equal(f.p_rab.Text, f.Плотность_рабочая1.Text)
             Assert.True(f.Frame_jidkost.Visible)
             Assert.False(f.Frame_gaz.Visible)
 

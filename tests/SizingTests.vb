@@ -48,6 +48,9 @@ Public Class SizingTests
     Public Sub Water_FlashingAboveDpkr_CavitationBelowIt()
         Using f = Open("Жидкость", "Вода (H2O)", "20000", "10", "0")
             AssertSized(f, "Область вскипания")
+            Dim flashing As String = f.ListBox1.Items.Cast(Of Object).Select(Function(i) CStr(i)).First(Function(s) s.StartsWith("Kv_vsk="))
+            f.D1.Text = f.d_usl.Text
+            Assert.Equal(f.rez_Kv_rasch.Text, CStr(Math.Round(CDbl(flashing.Substring(7)), 5)))
             f.t.Text = "20"
             f.P2.Text = "2"
             f.CommandButton3.PerformClick()
@@ -63,6 +66,9 @@ Public Class SizingTests
             Assert.Equal({"Fa=1", "4"}, {CStr(f.ListBox1.Items(1)), f.rez_Kv_prin.Text})
             f.P2.Text = "6"
             AssertSized(f, "Турбулентный поток")
+            Dim kv As Double = CDbl(f.rez_Kv_rasch.Text)
+            f.D1.Text = "150"
+            Assert.True(CDbl(f.rez_Kv_rasch.Text) > kv)
         End Using
     End Sub
 
@@ -79,6 +85,8 @@ Public Class SizingTests
             Assert.Equal(index, f.a.Text)
             f.P1.Text = "4"
             Assert.InRange(CDbl(f.m.Text), 0.008, 0.02)
+            f.P1.Text = "69"
+            Assert.InRange(CDbl(f.K.Text), 0.9, 0.93)
         End Using
     End Sub
 
