@@ -11,8 +11,8 @@ Partial Public Class Form_KV
         Dim Kv_lam As Object
         Dim Kv_rasch As Object
         Dim d_predp As Object
-        Dim v As Object
-        v = преобразовать_динамическую_вязкость_из_Па_с(СИ_Динамическая_вязкость.Text, "cP")
+        Dim vyazkost As Object
+        vyazkost = преобразовать_динамическую_вязкость_из_Па_с(СИ_Динамическая_вязкость.Text, "cP")
         ' Relative pressure drop. For example, P1 = 10 and P2 = 4 give x = 0.6.
         Dim x = (P1_si.Text - P2_si.Text) / P1_si.Text
         ' Dividing k by 1.4 makes Fa = 1 for a gas with k = 1.4.
@@ -47,20 +47,20 @@ Partial Public Class Form_KV
         Else
             ListBox1.Items.Add("Не критическое течение")
             Kv_turb = (Qrab.Text / (31.6 * e * Math.Sqrt(x * P1_si.Text * СИ_Плотность_рабочая1.Text)))
-            ' Laminar estimate, which depends on viscosity v and the drop P1 − P2 instead of
+            ' Laminar estimate, which depends on the viscosity and the drop P1 − P2 instead of
             ' density.
-            Kv_lam = (Qrab.Text * v / (217 * (P1_si.Text - P2_si.Text))) ^ (2 / 3) / (e * Fs1.Text)
+            Kv_lam = (Qrab.Text * vyazkost / (217 * (P1_si.Text - P2_si.Text))) ^ (2 / 3) / (e * Fs1.Text)
             ListBox1.Items.Add("Kv_turb=" & Kv_turb)
             ListBox1.Items.Add("Kv_lam=" & Kv_lam)
 
             ' The ratio of the turbulent to the laminar estimate selects the regime: below
             ' 0.46 is laminar, above 20 is turbulent, and values in between are transitional.
-            Dim v3 = Kv_turb / Kv_lam
-            ListBox1.Items.Add("Kv_turb_na_Kv_lam=" & v3)
-            If v3 < 0.46 Then
+            Dim kv_razdel = Kv_turb / Kv_lam
+            ListBox1.Items.Add("Kv_turb_na_Kv_lam=" & kv_razdel)
+            If kv_razdel < 0.46 Then
                 ListBox1.Items.Add("Ламинарный поток")
 
-                Kv_rasch = (Qrab.Text * v / (217 * (P1_si.Text - P2_si.Text))) ^ (2 / 3) / (e * Fs1.Text)
+                Kv_rasch = (Qrab.Text * vyazkost / (217 * (P1_si.Text - P2_si.Text))) ^ (2 / 3) / (e * Fs1.Text)
                 ListBox1.Items.Add("Kv_raschet=" & Kv_rasch)
 
                 d_predp = Math.Sqrt(Kv_rasch / Kvusl_d2.Text)
@@ -71,7 +71,7 @@ Partial Public Class Form_KV
                 load_du(d_predp)
             End If
 
-            If v3 > 20 Then
+            If kv_razdel > 20 Then
                 ListBox1.Items.Add("Турбулентный поток")
 
                 Kv_rasch = (Qrab.Text / (31.6 * e * Math.Sqrt(x * P1_si.Text * СИ_Плотность_рабочая1.Text)))
@@ -86,12 +86,12 @@ Partial Public Class Form_KV
                 load_du(d_predp)
             End If
 
-            If 0.46 < v3 And v3 < 20 Then
+            If 0.46 < kv_razdel And kv_razdel < 20 Then
                 ListBox1.Items.Add("Переходной режим")
 
                 ' Correction factor for the transitional regime, as a sixth-degree polynomial
-                ' in v3 over the range 0.46 to 20. Kv_rasch is divided by Fr below.
-                Dim Fr = -0.00000089157207181119 * v3 ^ 6 + 0.0000596526716580911 * v3 ^ 5 - 0.00155850917978846 * v3 ^ 4 + 0.0200999811341252 * v3 ^ 3 - 0.133465877192818 * v3 ^ 2 + 0.437877463987867 * v3 + 0.332713002364418
+                ' in kv_razdel over the range 0.46 to 20. Kv_rasch is divided by Fr below.
+                Dim Fr = -0.00000089157207181119 * kv_razdel ^ 6 + 0.0000596526716580911 * kv_razdel ^ 5 - 0.00155850917978846 * kv_razdel ^ 4 + 0.0200999811341252 * kv_razdel ^ 3 - 0.133465877192818 * kv_razdel ^ 2 + 0.437877463987867 * kv_razdel + 0.332713002364418
                 ListBox1.Items.Add("Fr=" & Fr)
                 Kv_rasch = (Qrab.Text / (31.6 * e * Fr * Math.Sqrt(x * P1_si.Text * СИ_Плотность_рабочая1.Text)))
                 ListBox1.Items.Add("Kv_raschet=" & Kv_rasch)
@@ -267,10 +267,8 @@ Partial Public Class Form_KV
     End Sub
 
     Private Sub sreda_sost_TextChanged(sender As Object, e As EventArgs) Handles sreda_sost.TextChanged, sreda_sost.SelectedIndexChanged
-        Dim Class_access_bd As Class_access_bd
-        Class_access_bd = New Class_access_bd
-        Dim polnoe_imya_bd1 = "vibor_klapana"
-        Dim MyConn As OleDb.OleDbConnection = Class_access_bd.connect_to_bd(polnoe_imya_bd1, True)
+        Dim access_bd As New Class_access_bd
+        Dim MyConn As OleDb.OleDbConnection = access_bd.connect_to_bd("vibor_klapana", True)
         If Not MyConn Is Nothing Then
             Dim MyCom As OleDb.OleDbCommand = MyConn.CreateCommand
             ' OLE DB binds ? placeholders by position. The parameter name is not used for
@@ -284,7 +282,7 @@ Partial Public Class Form_KV
             Loop
             MyReader.Close()
             If sreda.Items.Count > 0 Then sreda.SelectedIndex = 0
-            Class_access_bd.connect_close()
+            access_bd.connect_close()
             MyConn.Close()
         End If
         Q_tip_rashoda.Items.Clear()
@@ -323,10 +321,8 @@ Partial Public Class Form_KV
 
     Private Sub vid_reg_organa_TextChanged(sender As Object, e As EventArgs) Handles vid_reg_organa.TextChanged, vid_reg_organa.SelectedIndexChanged
         Сбросить_поля_результатов()
-        Dim Class_access_bd As Class_access_bd
-        Class_access_bd = New Class_access_bd
-        Dim polnoe_imya_bd1 = "vibor_klapana"
-        Dim MyConn As OleDb.OleDbConnection = Class_access_bd.connect_to_bd(polnoe_imya_bd1, True)
+        Dim access_bd As New Class_access_bd
+        Dim MyConn As OleDb.OleDbConnection = access_bd.connect_to_bd("vibor_klapana", True)
         If Not MyConn Is Nothing Then
             Dim MyCom As OleDb.OleDbCommand = MyConn.CreateCommand
             MyCom.CommandText = "select * from koef_pril9 where vid_reg_organa=?"

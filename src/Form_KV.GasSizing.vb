@@ -12,43 +12,43 @@ Partial Public Class Form_KV
         Dim d_itog_raschet
         Dim Xtr As Object
         Dim e As Object
-        Dim Ka As Object
+        Dim Fa As Object
         Dim Fp As Object
         Dim Fr As Object
         Dim Kv_turb
         Dim Kv_laminar
         Dim kv_razdel
         Dim Kv_tablich
-        Dim dstr0
-        Dim Qsi
+        Dim d_tablich
+        Dim x
         Dim vyazkost As Object
         vyazkost = преобразовать_динамическую_вязкость_из_Па_с(СИ_Динамическая_вязкость.Text, "cP")
         ' Drop ratio x. Example: P1=1.0 and P2=0.6 give x=0.4. If P1 equals P2, x is 0 and the
         ' flow counts as non-critical.
-        Qsi = (CDbl(P1_si.Text) - CDbl(P2_si.Text)) / CDbl(P1_si.Text)
-        ka = CDbl(a.Text) / 1.4
+        x = (CDbl(P1_si.Text) - CDbl(P2_si.Text)) / CDbl(P1_si.Text)
+        Fa = CDbl(a.Text) / 1.4
         Xtr = Xt.Text
-        ' Expansion factor. Example: x=0.3, ka=1 and Xtr=0.7 give e=1-0.3/2.1=0.857. At x=ka*Xtr
+        ' Expansion factor. Example: x=0.3, Fa=1 and Xtr=0.7 give e=1-0.3/2.1=0.857. At x=Fa*Xtr
         ' the formula gives 0.667, so 0.67 acts as its floor at the choked limit.
-        e = 1 - Qsi / (3 * ka * Xtr)
+        e = 1 - x / (3 * Fa * Xtr)
         If e < 0.67 Then
             e = 0.67
         End If
-        ListBox1.Items.Add("x=" & Qsi)
-        ListBox1.Items.Add("Fa=" & ka)
+        ListBox1.Items.Add("x=" & x)
+        ListBox1.Items.Add("Fa=" & Fa)
         ListBox1.Items.Add("Xtr=" & Xtr)
         ListBox1.Items.Add("e=" & e)
 
-        ' A drop ratio above ka*Xtr is choked flow. Anything else goes to the non-critical part at
+        ' A drop ratio above Fa*Xtr is choked flow. Anything else goes to the non-critical part at
         ' label 73.
-        If Not Qsi > ka * Xtr Then
+        If Not x > Fa * Xtr Then
             GoTo 73
         End If
 71:
         ListBox1.Items.Add("Критическое течение")
-        ' In choked flow, ka*Xtr takes the place of x under the root, because a larger drop adds
+        ' In choked flow, Fa*Xtr takes the place of x under the root, because a larger drop adds
         ' no flow.
-        Kv_raschet = Qrab.Text / (31.6 * e * Math.Sqrt(ka * Xtr * P1_si.Text * СИ_Плотность_рабочая1.Text))
+        Kv_raschet = Qrab.Text / (31.6 * e * Math.Sqrt(Fa * Xtr * P1_si.Text * СИ_Плотность_рабочая1.Text))
         ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
         ' First bore estimate from the Kv-per-d² ratio. Example: Kv=16 and Kvusl_d2=0.01 give
         ' d=40.
@@ -66,15 +66,15 @@ Partial Public Class Form_KV
             Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) / 0.00241 * (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
             ListBox1.Items.Add("Xtr=" & Xtr)
 
-            ' If the correction lifts ka*Xtr to x or above, the flow is no longer choked, and
+            ' If the correction lifts Fa*Xtr to x or above, the flow is no longer choked, and
             ' control leaves the loop for the non-critical part.
-            If Qsi > ka * Xtr Then
-                e = 1 - Qsi / (3 * ka * Xtr)
+            If x > Fa * Xtr Then
+                e = 1 - x / (3 * Fa * Xtr)
                 If e < 0.67 Then
                     e = 0.67
                 End If
                 ListBox1.Items.Add("e=" & e)
-                Kv_raschet = Qrab.Text / (31.6 * e * Fp * Math.Sqrt(ka * Xtr * P1_si.Text * СИ_Плотность_рабочая1.Text))
+                Kv_raschet = Qrab.Text / (31.6 * e * Fp * Math.Sqrt(Fa * Xtr * P1_si.Text * СИ_Плотность_рабочая1.Text))
                 ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
                 ' The Kz margin is applied only before the standard Kv lookup. Example: Kv=10 with
                 ' Kz=1.2 looks up 12. The result field divides the margin back out.
@@ -84,12 +84,12 @@ Partial Public Class Form_KV
                 ListBox1.Items.Add("Kv_tablich=" & Kv_tablich)
                 d_itog_raschet = Math.Sqrt(Kv_tablich / Kvusl_d2.Text)
                 ListBox1.Items.Add("d_raschet=" & d_itog_raschet)
-                dstr0 = tablich_du(d_itog_raschet)
-                ListBox1.Items.Add("d_tablich=" & dstr0)
+                d_tablich = tablich_du(d_itog_raschet)
+                ListBox1.Items.Add("d_tablich=" & d_tablich)
 
                 ' The loop ends only when the assumed bore covers the bore needed for the chosen
                 ' standard Kv.
-                If d_predp >= dstr0 Then
+                If d_predp >= d_tablich Then
                     ListBox1.Items.Add("Расчет выполнен")
                     rez_techenie.Text = "Критическое течение"
                     rez_techenie.ForeColor = Color.Red
@@ -107,7 +107,7 @@ Partial Public Class Form_KV
 
 73:
         ListBox1.Items.Add("Не критическое течение")
-        Kv_turb = Qrab.Text / (31.6 * e * Math.Sqrt(Qsi * P1_si.Text * СИ_Плотность_рабочая1.Text))
+        Kv_turb = Qrab.Text / (31.6 * e * Math.Sqrt(x * P1_si.Text * СИ_Плотность_рабочая1.Text))
         Kv_laminar = ((Qrab.Text * vyazkost) / (217 * (CDbl(P1_si.Text) - CDbl(P2_si.Text)))) ^ (2 / 3) / (e * Fs1.Text)
         ListBox1.Items.Add("Kv_turb=" & Kv_turb)
         ListBox1.Items.Add("Kv_lam=" & Kv_laminar)
@@ -134,8 +134,8 @@ Partial Public Class Form_KV
 
                 ' If the corrected Xtr makes the flow choked, the calculation restarts in the
                 ' critical part at label 71.
-                If Qsi < ka * Xtr Then
-                    e = 1 - Qsi / (3 * ka * Xtr)
+                If x < Fa * Xtr Then
+                    e = 1 - x / (3 * Fa * Xtr)
                     If e < 0.67 Then
                         e = 0.67
                     End If
@@ -148,10 +148,10 @@ Partial Public Class Form_KV
                     ListBox1.Items.Add("Kv_tablich=" & Kv_tablich)
                     d_itog_raschet = Math.Sqrt(Kv_tablich / Kvusl_d2.Text)
                     ListBox1.Items.Add("d_raschet=" & d_itog_raschet)
-                    dstr0 = tablich_du(d_itog_raschet)
-                    ListBox1.Items.Add("d_tablich=" & dstr0)
+                    d_tablich = tablich_du(d_itog_raschet)
+                    ListBox1.Items.Add("d_tablich=" & d_tablich)
 
-                    If d_predp >= dstr0 Then
+                    If d_predp >= d_tablich Then
                         ListBox1.Items.Add("Расчет выполнен")
                         rez_techenie.Text = "Ламинарный поток"
                         rez_techenie.ForeColor = Color.Orange
@@ -166,7 +166,7 @@ Partial Public Class Form_KV
 
         If kv_razdel > 20 Then
             ListBox1.Items.Add("Турбулентный поток")
-            Kv_raschet = Qrab.Text / (31.6 * e * Math.Sqrt(Qsi * P1_si.Text * СИ_Плотность_рабочая1.Text))
+            Kv_raschet = Qrab.Text / (31.6 * e * Math.Sqrt(x * P1_si.Text * СИ_Плотность_рабочая1.Text))
             ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
             d_predp = Math.Sqrt(Kv_raschet / Kvusl_d2.Text)
             ListBox1.Items.Add("d_predp=" & d_predp)
@@ -178,13 +178,13 @@ Partial Public Class Form_KV
                 Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) / 0.00241 * (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
                 ListBox1.Items.Add("Xtr=" & Xtr)
 
-                If Qsi < ka * Xtr Then
-                    e = 1 - Qsi / (3 * ka * Xtr)
+                If x < Fa * Xtr Then
+                    e = 1 - x / (3 * Fa * Xtr)
                     If e < 0.67 Then
                         e = 0.67
                     End If
                     ListBox1.Items.Add("e=" & e)
-                    Kv_raschet = Qrab.Text / (31.6 * e * Fp * Math.Sqrt(Qsi * P1_si.Text * СИ_Плотность_рабочая1.Text))
+                    Kv_raschet = Qrab.Text / (31.6 * e * Fp * Math.Sqrt(x * P1_si.Text * СИ_Плотность_рабочая1.Text))
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
                     Kv_raschet = Kv_raschet * Kz.Text
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
@@ -192,10 +192,10 @@ Partial Public Class Form_KV
                     ListBox1.Items.Add("Kv_tablich=" & Kv_tablich)
                     d_itog_raschet = Math.Sqrt(Kv_tablich / Kvusl_d2.Text)
                     ListBox1.Items.Add("d_raschet=" & d_itog_raschet)
-                    dstr0 = tablich_du(d_itog_raschet)
-                    ListBox1.Items.Add("d_tablich=" & dstr0)
+                    d_tablich = tablich_du(d_itog_raschet)
+                    ListBox1.Items.Add("d_tablich=" & d_tablich)
 
-                    If d_predp >= dstr0 Then
+                    If d_predp >= d_tablich Then
                         ListBox1.Items.Add("Расчет выполнен")
                         rez_techenie.Text = "Турбулентный поток"
                         rez_techenie.ForeColor = Color.Green
@@ -214,7 +214,7 @@ Partial Public Class Form_KV
             ' above enforces.
             Fr = -8.9157207181119E-07 * kv_razdel ^ 6 + 5.96526716580911E-05 * kv_razdel ^ 5 - 0.00155850917978846 * kv_razdel ^ 4 + 0.0200999811341252 * kv_razdel ^ 3 - 0.133465877192818 * kv_razdel ^ 2 + 0.437877463987867 * kv_razdel + 0.332713002364418
             ListBox1.Items.Add("Fr=" & Fr)
-            Kv_raschet = Qrab.Text / (31.6 * e * Fr * Math.Sqrt(Qsi * P1_si.Text * СИ_Плотность_рабочая1.Text))
+            Kv_raschet = Qrab.Text / (31.6 * e * Fr * Math.Sqrt(x * P1_si.Text * СИ_Плотность_рабочая1.Text))
             ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
             d_predp = Math.Sqrt(Kv_raschet / Kvusl_d2.Text)
             ListBox1.Items.Add("d_predp=" & d_predp)
@@ -226,13 +226,13 @@ Partial Public Class Form_KV
                 Xtr = Xtr / Fp ^ 2 * (1 + Xtr * (0.5 * (1 - (d_predp / D1.Text) ^ 2) ^ 2 + 1 - (d_predp / D1.Text) ^ 4) / 0.00241 * (Kv_raschet / d_predp ^ 2) ^ 2) ^ (-1)
                 ListBox1.Items.Add("Xtr=" & Xtr)
 
-                If Qsi < ka * Xtr Then
-                    e = 1 - Qsi / (3 * ka * Xtr)
+                If x < Fa * Xtr Then
+                    e = 1 - x / (3 * Fa * Xtr)
                     If e < 0.67 Then
                         e = 0.67
                     End If
                     ListBox1.Items.Add("e=" & e)
-                    Kv_raschet = Qrab.Text / (31.6 * e * Fp * Fr * Math.Sqrt(Qsi * P1_si.Text * СИ_Плотность_рабочая1.Text))
+                    Kv_raschet = Qrab.Text / (31.6 * e * Fp * Fr * Math.Sqrt(x * P1_si.Text * СИ_Плотность_рабочая1.Text))
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
                     Kv_raschet = Kv_raschet * Kz.Text
                     ListBox1.Items.Add("Kv_raschet=" & Kv_raschet)
@@ -240,10 +240,10 @@ Partial Public Class Form_KV
                     ListBox1.Items.Add("Kv_tablich=" & Kv_tablich)
                     d_itog_raschet = Math.Sqrt(Kv_tablich / Kvusl_d2.Text)
                     ListBox1.Items.Add("d_raschet=" & d_itog_raschet)
-                    dstr0 = tablich_du(d_itog_raschet)
-                    ListBox1.Items.Add("d_tablich=" & dstr0)
+                    d_tablich = tablich_du(d_itog_raschet)
+                    ListBox1.Items.Add("d_tablich=" & d_tablich)
 
-                    If d_predp >= dstr0 Then
+                    If d_predp >= d_tablich Then
                         ListBox1.Items.Add("Расчет выполнен")
                         rez_techenie.Text = "Переходной режим"
                         rez_techenie.ForeColor = Color.Orange
