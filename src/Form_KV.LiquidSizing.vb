@@ -19,18 +19,17 @@ Partial Public Class Form_KV
     End Sub
 
     Function расчетать_скорость_м_с(ByVal диаметр_мм, ByVal плотность_г_см3)
-        Dim Q_л_с, Q_см3_с, скорость
+        Dim площадь_мм2, Q_мм3_с
 
         ' 0.7857142857142857 is 11/14, which is pi/4 with pi taken as 22/7, so this is the
         ' cross-section of the bore. A bore of 50 gives about 1964.3.
-        Q_л_с = 0.7857142857142857 * (диаметр_мм ^ 2)
+        площадь_мм2 = 0.7857142857142857 * (диаметр_мм ^ 2)
         ' The factor 10^7/(1000*36) amounts to dividing by 36000 times the density. 3600 kg/h at
         ' density 1 gives 1000000, and with the 50 bore the speed is 1000000/1964.3/1000, about
         ' 0.51.
-        Q_см3_с = (CDbl(СИ_Расход_кг_ч.Text) * 10 ^ 7) / (плотность_г_см3 * 1000 * 36)
+        Q_мм3_с = (CDbl(СИ_Расход_кг_ч.Text) * 10 ^ 7) / (плотность_г_см3 * 1000 * 36)
 
-        скорость = (Q_см3_с / Q_л_с) / 1000
-        Return скорость
+        Return (Q_мм3_с / площадь_мм2) / 1000
     End Function
 
     Sub raschet_jidkost()
@@ -50,33 +49,33 @@ Partial Public Class Form_KV
         Dim gotov_old As Boolean = gotov
         gotov = False
 
-        Dim mu_si As Double
-        mu_si = CDbl(преобразовать_динамическую_вязкость_из_Па_с(СИ_Динамическая_вязкость.Text, "cP"))
+        Dim vyazkost As Double
+        vyazkost = преобразовать_динамическую_вязкость_из_Па_с(СИ_Динамическая_вязкость.Text, "cP")
 
-        Dim Fr_1 As Double
-        Dim Fr_2 As Double
+        Dim Kvt As Double
+        Dim Kvl As Double
         Dim Kvt_na_Kvl As Double
 
         ' This is the turbulent estimate. The density is scaled by 0.001 before use.
-        Fr_1 = CDbl(Qrab.Text) * Sqrt(CDbl(СИ_Плотность_нормальная.Text) * 0.001 / CDbl(dP.Text))
+        Kvt = CDbl(Qrab.Text) * Sqrt(CDbl(СИ_Плотность_нормальная.Text) * 0.001 / CDbl(dP.Text))
 
-        Fr_2 = (CDbl(Qrab.Text) * mu_si / (217 * CDbl(dP.Text))) ^ (2 / 3) / CDbl(Fs1.Text)
+        Kvl = (CDbl(Qrab.Text) * vyazkost / (217 * CDbl(dP.Text))) ^ (2 / 3) / CDbl(Fs1.Text)
 
         ' The ratio of the turbulent to the laminar Kv estimate selects the regime. At most 0.46
         ' is laminar, between 0.46 and 20 is transitional, and 20 and above is turbulent, flashing
         ' or cavitating.
-        Kvt_na_Kvl = Fr_1 / Fr_2
+        Kvt_na_Kvl = Kvt / Kvl
 
-        ListBox1.Items.Add("FpKv_turb=" & Math.Round(Fr_1, 5))
-        ListBox1.Items.Add("FpKv_lam=" & Math.Round(Fr_2, 5))
+        ListBox1.Items.Add("FpKv_turb=" & Math.Round(Kvt, 5))
+        ListBox1.Items.Add("FpKv_lam=" & Math.Round(Kvl, 5))
         ListBox1.Items.Add("Kvt_na_Kvl=" & Math.Round(Kvt_na_Kvl, 5))
 
 
         If Kvt_na_Kvl <= 0.46 Then 'Ламинарное течение
 
             ListBox1.Items.Add("Ламинарное течение----------------------------")
-            ' This starts equal to Fr_2, and the loop refines it with Fp.
-            Kv_lam = (CDbl(Qrab.Text) * mu_si / (217 * dP.Text)) ^ (2 / 3) / Fs1.Text
+            ' This starts equal to Kvl, and the loop refines it with Fp.
+            Kv_lam = (CDbl(Qrab.Text) * vyazkost / (217 * dP.Text)) ^ (2 / 3) / Fs1.Text
             d_predpologaemoe = d_usl.Text
             ListBox1.Items.Add("Kv_lam=" & Kv_lam)
             ListBox1.Items.Add("d_predpologaemoe=" & d_predpologaemoe)
@@ -86,12 +85,12 @@ Partial Public Class Form_KV
                 Fp = 1 / Sqrt(1 + (0.5 * (1 - (d_predpologaemoe / CDbl(D1.Text)) ^ 2) ^ 2 + 0.5 * (1 - (d_predpologaemoe / CDbl(D2.Text)) ^ 2) ^ 2 - (d_predpologaemoe / CDbl(D1.Text)) ^ 4 + (d_predpologaemoe / CDbl(D2.Text)) ^ 4) * Kv_lam ^ 2 / (0.0016 * d_predpologaemoe ^ 4))
                 ListBox1.Items.Add("Fp=" & Fp)
 
-                Kv_lam = (CDbl(Qrab.Text) * mu_si / (217 * dP.Text)) ^ (2 / 3) / (Fp * Fs1.Text)
+                Kv_lam = (CDbl(Qrab.Text) * vyazkost / (217 * dP.Text)) ^ (2 / 3) / (Fp * Fs1.Text)
                 ListBox1.Items.Add("Kv_lam=" & Kv_lam)
                 ' Kz is the margin applied before the table lookup.
                 Kv_lam = Kv_lam * CDbl(Kz.Text)
                 ListBox1.Items.Add("Kv_lam*1.2=" & Kv_lam)
-                Kv_tablich = CDbl(tablich_kvu(Kv_lam))
+                Kv_tablich = tablich_kvu(Kv_lam)
                 ListBox1.Items.Add("Kv_tablich=" & Kv_tablich)
                 d_rashchet = Sqrt(Kv_tablich / CDbl(Kvusl_d2.Text))
                 d_tablich = tablich_du(d_rashchet)
@@ -106,7 +105,7 @@ Partial Public Class Form_KV
                     ' The bore is looked up again 0.000001 past the current value, so the argument
                     ' no longer equals the current table bore. The loop repeats until the bore
                     ' derived from the chosen standard Kv fits within the assumed bore.
-                    d_predpologaemoe = CDbl(tablich_du(d_predpologaemoe + 0.000001))
+                    d_predpologaemoe = tablich_du(d_predpologaemoe + 0.000001)
                 End If
                 ListBox1.Items.Add("цикл-------")
             Loop While Not discr
@@ -152,7 +151,7 @@ Partial Public Class Form_KV
                     ListBox1.Items.Add("Kv_per=" & Kv_per)
                     Kv_per = Kv_per * CDbl(Kz.Text)
                     ListBox1.Items.Add("Kv_per*1.2=" & Kv_per)
-                    Kv_tablich = CDbl(tablich_kvu(Kv_per))
+                    Kv_tablich = tablich_kvu(Kv_per)
                     ListBox1.Items.Add("Kv_tablich=" & Kv_tablich)
                     d_rashchet = Sqrt(Kv_tablich / CDbl(Kvusl_d2.Text))
                     d_tablich = tablich_du(d_rashchet)
@@ -162,7 +161,7 @@ Partial Public Class Form_KV
                     If d_predpologaemoe >= d_tablich Then
                         discr = -1
                     Else
-                        d_predpologaemoe = CDbl(tablich_du(d_predpologaemoe + 0.000001))
+                        d_predpologaemoe = tablich_du(d_predpologaemoe + 0.000001)
                     End If
                     ListBox1.Items.Add("цикл-------")
                 Loop While Not discr
@@ -214,7 +213,7 @@ Partial Public Class Form_KV
                         ListBox1.Items.Add("Kv_vsk=" & Kv_vsk)
                         Kv_vsk = Kv_vsk * CDbl(Kz.Text)
                         ListBox1.Items.Add("Kv_vsk*1.2=" & Kv_vsk)
-                        Kv_tablich = CDbl(tablich_kvu(Kv_vsk))
+                        Kv_tablich = tablich_kvu(Kv_vsk)
                         ListBox1.Items.Add("Kv_tablich=" & Kv_tablich)
                         d_rashchet = Sqrt(Kv_tablich / CDbl(Kvusl_d2.Text))
                         d_tablich = tablich_du(d_rashchet)
@@ -224,7 +223,7 @@ Partial Public Class Form_KV
                         If d_predpologaemoe >= d_tablich Then
                             discr = -1
                         Else
-                            d_predpologaemoe = CDbl(tablich_du(d_predpologaemoe + 0.000001))
+                            d_predpologaemoe = tablich_du(d_predpologaemoe + 0.000001)
                         End If
                         ListBox1.Items.Add("цикл-------")
                     Loop While Not discr
@@ -269,7 +268,7 @@ Partial Public Class Form_KV
                 MsgBox("Ошибка Kv больше 4000")
                 GoTo L2
             End If
-            Kv_tablich = CDbl(tablich_kvu(Kv_turb))
+            Kv_tablich = tablich_kvu(Kv_turb)
             ListBox1.Items.Add("Kv_tablich=" & Kv_tablich)
             d_rashchet = Sqrt(Kv_tablich / CDbl(Kvusl_d2.Text))
             d_tablich = tablich_du(d_rashchet)
@@ -279,7 +278,7 @@ Partial Public Class Form_KV
             If d_predpologaemoe >= d_tablich Then
                 discr = -1
             Else
-                d_predpologaemoe = CDbl(tablich_du(d_predpologaemoe + 0.000001))
+                d_predpologaemoe = tablich_du(d_predpologaemoe + 0.000001)
             End If
             ' A bore lookup of 0 ends the search with a note instead of looping.
             If d_predpologaemoe = 0 Then
