@@ -1,5 +1,4 @@
 Imports System.Math
-Imports System.Data.OleDb
 
 
 Partial Public Class Form_KV
@@ -23,7 +22,7 @@ Partial Public Class Form_KV
 
         Dim Bagg, Ba, Bat_1, Bir_1, Bir_2, Bdir, D As Double
 
-        Dim Xa_IsNothing As Double
+        Dim X_metan As Double
 
 
         Dim Kvaz_Zovnesh As Double
@@ -57,9 +56,9 @@ Partial Public Class Form_KV
         Zvaz_zov_pr = 1 - ((0.0741 * СИ_Плотность_нормальная.Text - 0.006 - 0.063 * Малярная_доля_Ха.Text - 0.0575 * Малярная_доля_Ху.Text) ^ 2)
         ' Fraction left after both listed components: 0.03 and 0.01 leave 0.96. C_0_p divides by
         ' this, so fractions summing to 1 give an infinite or NaN result.
-        Xa_IsNothing = 1 - Малярная_доля_Ха.Text - Малярная_доля_Ху.Text
+        X_metan = 1 - Малярная_доля_Ха.Text - Малярная_доля_Ху.Text
         'газовой постоянной расчетной многокомпонентной смеси газов
-        C_0_p = (24.05525 * Zvaz_zov_pr * СИ_Плотность_нормальная.Text - 28.0135 * Малярная_доля_Ха.Text - 44.01 * Малярная_доля_Ху.Text) / Xa_IsNothing
+        C_0_p = (24.05525 * Zvaz_zov_pr * СИ_Плотность_нормальная.Text - 28.0135 * Малярная_доля_Ха.Text - 44.01 * Малярная_доля_Ху.Text) / X_metan
         'эквивалентная молярная масса многокомпонентной смеси газов,  кг/кмоль
         m0 = 128.64 + 47.479 * C_0_p
 
@@ -90,15 +89,15 @@ Partial Public Class Form_KV
         'от смешанных N2 и CH4:
         '----
 
-        Bagg = Xa_IsNothing ^ 2 * r_0 + Xa_IsNothing * Малярная_доля_Ха.Text * Fjj_rv * (r_0 + r_1) - 1.73 * Xa_IsNothing * Малярная_доля_Ху.Text * (r_0 * r_3) ^ (1 / 2) _
+        Bagg = X_metan ^ 2 * r_0 + X_metan * Малярная_доля_Ха.Text * Fjj_rv * (r_0 + r_1) - 1.73 * X_metan * Малярная_доля_Ху.Text * (r_0 * r_3) ^ (1 / 2) _
             + Малярная_доля_Ха.Text ^ 2 * r_1 + 2 * Малярная_доля_Ха.Text * Малярная_доля_Ху.Text * r_2 + Малярная_доля_Ху.Text ^ 2 * r_3
 
         'от последних объемно симметричных (N2, N2): 
         '----
 
-        Ba = Xa_IsNothing ^ 3 * r_4 + 3 * Xa_IsNothing ^ 2 * Малярная_доля_Ха.Text * Gjj_N2 * ((r_4 ^ 2 * r_5) ^ (1 / 3)) + 2.76 * Xa_IsNothing ^ 2 * Малярная_доля_Ху.Text * ((r_4 ^ 2 * r_6) ^ (1 / 3)) + _
-        3 * Xa_IsNothing * Малярная_доля_Ха.Text ^ 2 * Gjj_N2 * (r_4 * r_5 ^ 2) ^ (1 / 3) + 6.6 * Xa_IsNothing * Малярная_доля_Ха.Text * Малярная_доля_Ху.Text * (r_4 * r_5 * r_6) ^ (1 / 3) _
-          + 2.76 * Xa_IsNothing * Малярная_доля_Ху.Text ^ 2 * (r_4 * r_6 ^ 2) ^ (1 / 3) + Малярная_доля_Ха.Text ^ 3 * r_5 + 3 * Малярная_доля_Ха.Text ^ 2 * Малярная_доля_Ху.Text * r_7 + _
+        Ba = X_metan ^ 3 * r_4 + 3 * X_metan ^ 2 * Малярная_доля_Ха.Text * Gjj_N2 * ((r_4 ^ 2 * r_5) ^ (1 / 3)) + 2.76 * X_metan ^ 2 * Малярная_доля_Ху.Text * ((r_4 ^ 2 * r_6) ^ (1 / 3)) + _
+        3 * X_metan * Малярная_доля_Ха.Text ^ 2 * Gjj_N2 * (r_4 * r_5 ^ 2) ^ (1 / 3) + 6.6 * X_metan * Малярная_доля_Ха.Text * Малярная_доля_Ху.Text * (r_4 * r_5 * r_6) ^ (1 / 3) _
+          + 2.76 * X_metan * Малярная_доля_Ху.Text ^ 2 * (r_4 * r_6 ^ 2) ^ (1 / 3) + Малярная_доля_Ха.Text ^ 3 * r_5 + 3 * Малярная_доля_Ха.Text ^ 2 * Малярная_доля_Ху.Text * r_7 + _
           3 * Малярная_доля_Ха.Text * Малярная_доля_Ху.Text ^ 2 * r_8 + Малярная_доля_Ху.Text ^ 3 * r_6
 
         'Приведенная_плотность_газового_потока
@@ -208,10 +207,8 @@ Partial Public Class Form_KV
     End Function
     Public Function temper_nash_para_ot_davlen(ByVal davlen_para)
         'Взято из 2003 леса
-        Dim temper
         ' Natural log, so a pressure of zero or below gives NaN, not an exception.
-        temper = (233.77 * Math.Log(davlen_para) + 115.72) / (16.57 - 0.997 * Math.Log(davlen_para))
-        Return temper
+        Return (233.77 * Math.Log(davlen_para) + 115.72) / (16.57 - 0.997 * Math.Log(davlen_para))
     End Function
     Public Function davlen_nash_para_ot_temper(ByVal temper_para)
         'проверка на температуру
@@ -221,13 +218,11 @@ Partial Public Class Form_KV
             Return 0.1
         End If
         'расчет
-        Dim rez
         'начальные перменные
         Dim X_kr = temper_para / 647.14
         Dim t1 = 1 - X_kr
         'расчет давления по при зданом значении температуры и плотности
-        rez = 22.064 * Math.Exp((-7.85823 * t1 + 1.83991 * t1 ^ (3 / 2) - 11.7811 * t1 ^ (3) + 22.6405 * t1 ^ (7 / 2) - 15.9393 * t1 ^ (4) + 1.77516 * t1 ^ (15 / 2)) / X_kr)
-        Return rez
+        Return 22.064 * Math.Exp((-7.85823 * t1 + 1.83991 * t1 ^ (3 / 2) - 11.7811 * t1 ^ (3) + 22.6405 * t1 ^ (7 / 2) - 15.9393 * t1 ^ (4) + 1.77516 * t1 ^ (15 / 2)) / X_kr)
     End Function
     'изменение перепада давления
     Private Sub P1_si_Kpa_TextChanged(sender As System.Object, e As System.EventArgs) Handles P1_si_Kpa.TextChanged

@@ -99,7 +99,7 @@ Partial Public Class Form_KV
             End If
 
             'приведённые давление (22,064 МПа - критическое) и температура (647,14 К - критическая)
-            Dim Вт, tetta
+            Dim Ppriv, tetta
 
             'вода
             If sreda.Text = "Вода (H2O)" Then
@@ -112,11 +112,11 @@ Partial Public Class Form_KV
                 СИ_Динамическая_вязкость.Text = Math.Round(СИ_Плотность_рабочая1.Text * СИ_Кинематическая_вязкость.Text / 10000, 10)
                 m_ediz_TextChanged(Nothing, Nothing)
 
-                Вт = P1_si_pa.Text / 22.064
+                Ppriv = P1_si_pa.Text / 22.064
                 tetta = tk.Text / 647.14
 
                 'плотность воды
-                p_rab.Text = 1 / (114.332 * tetta - 431.6382 + 706.5474 * tetta ^ -1 - 641.9127 * tetta ^ -2 + 349.4417 * tetta ^ -3 - 113.8191 * tetta ^ -4 + 20.5199 * tetta ^ -5 - 1.578507 * tetta ^ -6 + Вт * (-3.117072 + 6.589303 * tetta ^ -1 - 5.210142 * tetta ^ -2 + 1.819096 * tetta ^ -3 - 0.2365448 * tetta ^ -4) + Вт ^ 2 * (-6.417443 * tetta + 19.84842 - 24.00174 * tetta ^ -1 + 14.21655 * tetta ^ -2 - 4.13194 * tetta ^ -3 + 0.4721637 * tetta ^ -4))
+                p_rab.Text = 1 / (114.332 * tetta - 431.6382 + 706.5474 * tetta ^ -1 - 641.9127 * tetta ^ -2 + 349.4417 * tetta ^ -3 - 113.8191 * tetta ^ -4 + 20.5199 * tetta ^ -5 - 1.578507 * tetta ^ -6 + Ppriv * (-3.117072 + 6.589303 * tetta ^ -1 - 5.210142 * tetta ^ -2 + 1.819096 * tetta ^ -3 - 0.2365448 * tetta ^ -4) + Ppriv ^ 2 * (-6.417443 * tetta + 19.84842 - 24.00174 * tetta ^ -1 + 14.21655 * tetta ^ -2 - 4.13194 * tetta ^ -3 + 0.4721637 * tetta ^ -4))
                 p_rab_TextChanged(Nothing, Nothing)
             End If
 
@@ -129,16 +129,16 @@ Partial Public Class Form_KV
             'вязкость и коэффициенты для пара
             If sreda_sost.Text = "Пар" Then
 
-                Вт = P1_si_pa.Text / 22.064
+                Ppriv = P1_si_pa.Text / 22.064
                 ' These values are recomputed because the water branch sets them only for water.
                 tetta = tk.Text / 647.14
 
                 'динамическая вязкость пара
                 СИ_Динамическая_вязкость.Text = ((0.1 * (-22.391 * tetta ^ 2 + 326.46 * tetta - 78.034 +
                     6.6119 * tetta ^ -2 +
-                    Вт * (65.605 * tetta ^ -2 - 74.535 * tetta ^ -3) +
-                    Вт ^ 2 * (-19.052 + 124.47 * tetta ^ -2 - 97.428 * tetta ^ -3) +
-                    Вт ^ 3 * (-1281.1 + 4910.2 * tetta ^ -1 - 6293.7 * tetta ^ -2 +
+                    Ppriv * (65.605 * tetta ^ -2 - 74.535 * tetta ^ -3) +
+                    Ppriv ^ 2 * (-19.052 + 124.47 * tetta ^ -2 - 97.428 * tetta ^ -3) +
+                    Ppriv ^ 3 * (-1281.1 + 4910.2 * tetta ^ -1 - 6293.7 * tetta ^ -2 +
                     2699.2 * tetta ^ -3)) / 1000000))
 
                 m_ediz_TextChanged(Nothing, Nothing)
@@ -150,19 +150,19 @@ Partial Public Class Form_KV
 
                 'коэффициент a для пара
                 a.Text = (1.151215 + 0.197757 * tetta ^ -1 - 0.0583239 * tetta ^ -2 +
-                Вт * (0.147714 * tetta ^ -3 - 0.164463 * tetta ^ -4) +
-                Вт ^ 2 * (-39.0946 + 172.75 * tetta ^ -1 - 283.683 * tetta ^ -2 + 205.208 * tetta ^ -3 - 55.2146 * tetta ^ -4) +
-                Вт ^ 3 * (15.0622 * tetta ^ -1 - 53.835 * tetta ^ -2 + 63.7138 * tetta ^ -3 - 24.9018 * tetta ^ -4))
+                Ppriv * (0.147714 * tetta ^ -3 - 0.164463 * tetta ^ -4) +
+                Ppriv ^ 2 * (-39.0946 + 172.75 * tetta ^ -1 - 283.683 * tetta ^ -2 + 205.208 * tetta ^ -3 - 55.2146 * tetta ^ -4) +
+                Ppriv ^ 3 * (15.0622 * tetta ^ -1 - 53.835 * tetta ^ -2 + 63.7138 * tetta ^ -3 - 24.9018 * tetta ^ -4))
 
                 'коэффициент сжимаемости K для перегретого пара
                 If sreda.Text = "Перегретый водяной пар" Then
-                    K.Text = (1 + Вт *
+                    K.Text = (1 + Ppriv *
                             (0.4409392 * tetta ^ -1 - 1.386598 * tetta ^ -2 + 1.380501 * tetta ^ -3 - 0.7644377 * tetta ^ -4) +
-                            Вт ^ 2 * (56.40548 * tetta ^ -1 - 297.0161 * tetta ^ -2 + 617.8258 * tetta ^ -3 - 634.747 * tetta ^ -4 +
+                            Ppriv ^ 2 * (56.40548 * tetta ^ -1 - 297.0161 * tetta ^ -2 + 617.8258 * tetta ^ -3 - 634.747 * tetta ^ -4 +
                             322.8009 * tetta ^ -5 - 65.45004 * tetta ^ -6) +
-                            Вт ^ 3 * (149.3651 * tetta ^ -1 - 895.0375 * tetta ^ -2 + 2123.035 * tetta ^ -3 - 2488.625 * tetta ^ -4 +
+                            Ppriv ^ 3 * (149.3651 * tetta ^ -1 - 895.0375 * tetta ^ -2 + 2123.035 * tetta ^ -3 - 2488.625 * tetta ^ -4 +
                             1439.213 * tetta ^ -5 - 327.7709 * tetta ^ -6) +
-                            Вт ^ 4 * (151.1386 - 967.3387 * tetta ^ -1 + 2478.739 * tetta ^ -2 - 3178.106 * tetta ^ -3 +
+                            Ppriv ^ 4 * (151.1386 - 967.3387 * tetta ^ -1 + 2478.739 * tetta ^ -2 - 3178.106 * tetta ^ -3 +
                             2038.512 * tetta ^ -4 - 523.2041 * tetta ^ -5))
                 End If
 
@@ -190,8 +190,6 @@ Partial Public Class Form_KV
     ''' so 80 °C gives 0.88458.
     ''' </summary>
     Function вычислить_плотность_мазута_М40(температура_мазута_С)
-        Dim p_rab1
-        p_rab1 = 0.921 - 0.000607 * (температура_мазута_С - 20)
-        вычислить_плотность_мазута_М40 = p_rab1
+        вычислить_плотность_мазута_М40 = 0.921 - 0.000607 * (температура_мазута_С - 20)
     End Function
 End Class
