@@ -72,33 +72,33 @@ have_con:
         If for_read_only = False Then
             Dim kolvo_str As Integer
             kolvo_str = 0
-            Dim com99 As System.Data.OleDb.OleDbCommand = con.CreateCommand()
-            com99.CommandText = "SELECT * from users_db where user_login=? and user_pass=?"
+            Dim com_select As System.Data.OleDb.OleDbCommand = con.CreateCommand()
+            com_select.CommandText = "SELECT * from users_db where user_login=? and user_pass=?"
             ' OLE DB binds ? placeholders by position, so parameters must be added in the same
             ' order as in the SQL.
-            com99.Parameters.AddWithValue("@user_login", user_name)
-            com99.Parameters.AddWithValue("@user_pass", user_password)
+            com_select.Parameters.AddWithValue("@user_login", user_name)
+            com_select.Parameters.AddWithValue("@user_pass", user_password)
 
 
-            Dim REAd As System.Data.OleDb.OleDbDataReader = com99.ExecuteReader()
+            Dim reader As System.Data.OleDb.OleDbDataReader = com_select.ExecuteReader()
 
 
-            While REAd.Read()
+            While reader.Read()
                 kolvo_str = kolvo_str + 1
             End While
-            REAd.Close()
+            reader.Close()
 
             If kolvo_str > 0 Then
                 ' Every matching row gets its kolvo_obrasheniy raised by one on each successful
                 ' write login.
                 Dim zapros_vstavka As String = "update users_db set kolvo_obrasheniy=kolvo_obrasheniy+1 where user_login=? and user_pass=?"
-                Dim command99 As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand
-                command99.Connection = con
-                command99.CommandText = zapros_vstavka
-                command99.Parameters.AddWithValue("@user_login", user_name)
-                command99.Parameters.AddWithValue("@user_pass", user_password)
-                command99.ExecuteNonQuery()
-                command99 = Nothing
+                Dim com_update As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand
+                com_update.Connection = con
+                com_update.CommandText = zapros_vstavka
+                com_update.Parameters.AddWithValue("@user_login", user_name)
+                com_update.Parameters.AddWithValue("@user_pass", user_password)
+                com_update.ExecuteNonQuery()
+                com_update = Nothing
             Else
                 connect_to_bd = Nothing
                 Exit Function

@@ -1,8 +1,6 @@
 Partial Public Class Form_KV
     Inherits System.Windows.Forms.Form
 
-    '###############################################variables############################################################
-
 #Region "Проверки"
 
     ''' <summary>
@@ -151,7 +149,7 @@ Partial Public Class Form_KV
 
         Select Case skorost_V2_ediz.Text
             Case "м/с"
-                skorost_V2.Text = Math.Round(CDbl(СИ_Скорость_потока_после_регулятора.Text) * 1, 5)
+                skorost_V2.Text = Math.Round(CDbl(СИ_Скорость_потока_после_регулятора.Text), 5)
             Case "м/мин"
                 skorost_V2.Text = Math.Round(CDbl(СИ_Скорость_потока_после_регулятора.Text) * 60, 5)
             Case "см/с"
@@ -183,11 +181,10 @@ Partial Public Class Form_KV
 
         ' tk holds Kelvin and is parsed for every medium, not only water.
         Dim t As Double = CDbl(tk.Text) - 273.15
-        Dim t1 = t
         If sreda.Text = "Вода (H2O)" Then
             ' Water limit falls with temperature: 4, 3, 2.5 and then 2 m/s. For example, water at
             ' 60 °C is flagged above 2.5 m/s.
-            If t1 <= 10 And CDbl(СИ_Скорость_потока_до_регулятора.Text) > 4 Or 10 < t1 And t1 <= 50 And CDbl(СИ_Скорость_потока_до_регулятора.Text) > 3 Or 50 < t1 And t1 <= 70 And CDbl(СИ_Скорость_потока_до_регулятора.Text) > 2.5 Or 70 < t1 And CDbl(СИ_Скорость_потока_до_регулятора.Text) > 2 Then
+            If t <= 10 And CDbl(СИ_Скорость_потока_до_регулятора.Text) > 4 Or 10 < t And t <= 50 And CDbl(СИ_Скорость_потока_до_регулятора.Text) > 3 Or 50 < t And t <= 70 And CDbl(СИ_Скорость_потока_до_регулятора.Text) > 2.5 Or 70 < t And CDbl(СИ_Скорость_потока_до_регулятора.Text) > 2 Then
                 Label_V1.Text = "Скорость большая"
             End If
 
@@ -230,9 +227,8 @@ Partial Public Class Form_KV
         End If
 
         Dim t As Double = CDbl(tk.Text) - 273.15
-        Dim t1 = t
         If sreda.Text = "Вода (H2O)" Then
-            If t1 <= 10 And CDbl(СИ_Скорость_потока_после_регулятора.Text) > 4 Or 10 < t1 And t1 <= 50 And CDbl(СИ_Скорость_потока_после_регулятора.Text) > 3 Or 50 < t1 And t1 <= 70 And CDbl(СИ_Скорость_потока_после_регулятора.Text) > 2.5 Or 70 < t1 And CDbl(СИ_Скорость_потока_после_регулятора.Text) > 2 Then
+            If t <= 10 And CDbl(СИ_Скорость_потока_после_регулятора.Text) > 4 Or 10 < t And t <= 50 And CDbl(СИ_Скорость_потока_после_регулятора.Text) > 3 Or 50 < t And t <= 70 And CDbl(СИ_Скорость_потока_после_регулятора.Text) > 2.5 Or 70 < t And CDbl(СИ_Скорость_потока_после_регулятора.Text) > 2 Then
                 Label_V2.Text = "Скорость большая"
             End If
 

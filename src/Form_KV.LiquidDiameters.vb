@@ -257,8 +257,6 @@ vyxod_from_raschet_predel:
         ' The water bands are in Celsius. Exact boundary values fall into the lower band, for
         ' example 10 °C uses 4 m/s.
         t = CDbl(tk.Text) - 273.15 ' Температура в целях подбора диаметра переводится из К в С
-        Dim temp As Double
-        temp = t
 
         If sreda.Text = "Вода (H2O)" Then
             If IsNumeric(СИ_Скорость_потока_до_регулятора.Text) Then
@@ -284,22 +282,22 @@ vyxod_from_raschet_predel:
             End If
 
             If IsNumeric(СИ_Скорость_потока_после_регулятора.Text) Then
-                If temp <= 10 Then
+                If t <= 10 Then
                     new_D2 = Math.Sqrt((4 * CDbl(Qrab2_m3_s.Text)) / (3.14 * 4)) * 1000 'm в мм
                     new_D2 = tablich_du(new_D2)
                 End If
 
-                If 10 < temp And temp <= 50 Then
+                If 10 < t And t <= 50 Then
                     new_D2 = Math.Sqrt((4 * CDbl(Qrab2_m3_s.Text)) / (3.14 * 3)) * 1000 'm в мм
                     new_D2 = tablich_du(new_D2)
                 End If
 
-                If 50 < temp And temp <= 70 Then
+                If 50 < t And t <= 70 Then
                     new_D2 = Math.Sqrt((4 * CDbl(Qrab2_m3_s.Text)) / (3.14 * 2.5)) * 1000 'm в мм
                     new_D2 = tablich_du(new_D2)
                 End If
 
-                If temp > 70 Then
+                If t > 70 Then
                     new_D2 = Math.Sqrt((4 * CDbl(Qrab2_m3_s.Text)) / (3.14 * 2)) * 1000 'm в мм
                     new_D2 = tablich_du(new_D2)
                 End If
