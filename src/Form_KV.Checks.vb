@@ -1,5 +1,4 @@
 Partial Public Class Form_KV
-    Inherits System.Windows.Forms.Form
 
 #Region "Проверки"
 

@@ -3,7 +3,6 @@ Imports System.Math
 
 
 Partial Public Class Form_KV
-    Inherits System.Windows.Forms.Form
 
 
     ''' <summary>

@@ -1,7 +1,4 @@
-Imports System.ComponentModel
-
 Partial Public Class Form_KV
-    Inherits System.Windows.Forms.Form
 
     Dim gotov As Boolean = False 'готовность к работе (все файлы на месте)
     ''' <summary>

@@ -1,5 +1,4 @@
 Partial Public Class Form_KV
-    Inherits Form
 
     ''' <summary>
     ''' Sizes a gas or steam valve. It writes each intermediate value to ListBox1 and then fills

@@ -1,5 +1,4 @@
 Partial Public Class Form_KV
-    Inherits Form
 
     ''' <summary>
     ''' Sizes the valve for gas service. It finds the flow regime, then repeats with a standard

@@ -1,5 +1,4 @@
 Partial Class Form_KV
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents Label56 As System.Windows.Forms.Label
     Friend WithEvents CommandButton4 As System.Windows.Forms.Button

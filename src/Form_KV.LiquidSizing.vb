@@ -3,7 +3,6 @@ Imports System.Math
 ''' Расчет клапанов регулирующих.
 ''' </summary>
 Partial Public Class Form_KV
-    Inherits System.Windows.Forms.Form
 
     Private Sub d_usl_SelectedIndexChanged(sender As Object, e As EventArgs) Handles d_usl.SelectedIndexChanged
 

@@ -2,7 +2,6 @@ Imports System.Math
 
 
 Partial Public Class Form_KV
-    Inherits System.Windows.Forms.Form
 
     'расчет показателей природного газа
     Sub расчет_показателей_природного_газа()

@@ -1,5 +1,4 @@
 Partial Class Form_KV
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents Label81 As System.Windows.Forms.Label
     Friend WithEvents Panel9 As System.Windows.Forms.Panel

@@ -1,5 +1,4 @@
 Partial Public Class Form_KV
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' This is a sixth-degree polynomial in temperature in °C, and the sum is scaled by 0.01. With

@@ -1,5 +1,4 @@
 Partial Public Class Form_KV
-    Inherits Form
 
     ''' <summary>
     ''' Does nothing until gotov is set. Every value is read from and written to control Text with
